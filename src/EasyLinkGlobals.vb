@@ -279,7 +279,7 @@ Public Class Functions
         If (Regex.IsMatch(password, "[a-z]", RegexOptions.ECMAScript) AndAlso Regex.IsMatch(password, "[A-Z]", RegexOptions.ECMAScript)) Then
             rating += 1
         End If
-        If Regex.IsMatch(password, "[!,@,#,$,%,^,&,*,?,_,~,-,£,(,)]", RegexOptions.ECMAScript) Then
+        If Regex.IsMatch(password, "[!,@,#,$,%,^,&,*,?,_,~,\-,£,(,)]", RegexOptions.ECMAScript) Then
             rating += 1
         End If
 
@@ -440,7 +440,7 @@ Public Module Extensions
         Dim posFrom As Integer = source.IndexOf(findFrom)
         If posFrom >= 0 Then
 
-            Dim posTo As Integer = source.IndexOf(findTo, posFrom)
+            Dim posTo As Integer = source.IndexOf(findTo, posFrom + findFrom.Length)
             If posTo >= 0 Then
                 ' "a[b]c".Between("[", "]") gives "b". If either marker is missing, the result is
                 ' empty.
