@@ -329,7 +329,7 @@ Public Class Functions
         ''We don't care what the UI displays and what day folks consider the First Day Of The Week (eg Monday, in Australia).
         ''The Calc Logic uses Sunday ~~ 0
 
-        If (now.DayOfWeek) <> 0 Then
+        If now.DayOfWeek <> DayOfWeek.Sunday Then
 
             Dim iDayOfWeek As Integer = (CInt(now.DayOfWeek) - 1)
 
