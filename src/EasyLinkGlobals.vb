@@ -377,18 +377,18 @@ Public Class Functions
 
         Dim listOrder As Integer = 0
 
-        Dim rowKey As Integer = seedValue Mod 10
+        Dim remainder As Integer = seedValue Mod 10
 
-        If rowKey = 0 Then
+        If remainder = 0 Then
 
             listOrder = seedValue + 10
 
         Else
 
-            rowKey = 10 - rowKey
+            remainder = 10 - remainder
 
 
-            listOrder = seedValue + rowKey
+            listOrder = seedValue + remainder
 
         End If
 
